@@ -88,12 +88,10 @@ Public Class Form1
         'Applying changes on pinned item/s
         Try
             Dim fi As New FileInfo(TextBox3.Text)
-            ' Only the folder's own name is passed as working directory, e.g. C:\Tools\app.exe
-            ' gives "Tools".
             Create_ShortCut(TextBox3.Text,
                  TextBox4.Text & "\Microsoft\Internet Explorer\Quick Launch\User Pinned\TaskBar\",
                  TextBox1.Text,
-                 fi.Directory.Name,
+                 fi.DirectoryName,
                  1,
                  TextBox2.Text)
         Catch ex As Exception
@@ -264,7 +262,7 @@ L0:
             Create_ShortCut(TextBox6.Text,
                  TextBox4.Text & "\Microsoft\Internet Explorer\Quick Launch\User Pinned\StartMenu\",
                  TextBox5.Text,
-                 fi.Directory.Name,
+                 fi.DirectoryName,
                  1,
                  TextBox7.Text)
         Catch ex As Exception
