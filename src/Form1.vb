@@ -41,10 +41,6 @@ Public Class Form1
                          ByVal Window_Style As Integer, _
                          ByVal Icon As String)
 
-        ' Any failing step is skipped and execution goes on to Return True, so the result never
-        ' tells whether the shortcut was saved.
-        On Error Resume Next
-
         Dim WSshell, link As Object
 
         WSshell = CreateObject("WScript.Shell")
@@ -102,7 +98,7 @@ Public Class Form1
     Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' Errors are ignored so closing works even when the file was never created.
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\RebuildCache.bat")
+            My.Computer.FileSystem.DeleteFile("RebuildCache.bat")
         Catch ex As Exception
 
         End Try
@@ -154,7 +150,9 @@ Public Class Form1
                 PictureBox1.Image = Nothing
                 ' Image is cleared first so only one of the two previews shows; .ico loads here,
                 ' while .exe throws and falls through to its associated icon.
-                PictureBox1.BackgroundImage = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+                Using img = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+                    PictureBox1.BackgroundImage = New Bitmap(img)
+                End Using
             Catch ex As Exception
                 PictureBox1.BackgroundImage = Nothing
                 Dim ic As Icon = Icon.ExtractAssociatedIcon(OpenFileDialog1.FileName)
@@ -225,13 +223,13 @@ L0:
 
             'Restart the explorer
             writeScrpt()
-            Process.Start("Restart.bat")
             Dim psi2 = New ProcessStartInfo("Restart.bat")
             With psi2
                 .WindowStyle = ProcessWindowStyle.Hidden
             End With
             Process.Start(psi2)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -288,7 +286,9 @@ L0:
         If rt = Windows.Forms.DialogResult.OK Then
             Try
                 PictureBox2.Image = Nothing
-                PictureBox2.BackgroundImage = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+                Using img = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+                    PictureBox2.BackgroundImage = New Bitmap(img)
+                End Using
             Catch ex As Exception
                 PictureBox2.BackgroundImage = Nothing
                 Dim ic As Icon = Icon.ExtractAssociatedIcon(OpenFileDialog1.FileName)
@@ -313,13 +313,13 @@ L0:
 
             'Restart the explorer
             writeScrpt()
-            Process.Start("Restart.bat")
             Dim psi2 = New ProcessStartInfo("Restart.bat")
             With psi2
                 .WindowStyle = ProcessWindowStyle.Hidden
             End With
             Process.Start(psi2)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class

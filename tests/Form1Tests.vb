@@ -143,7 +143,8 @@ Public Class Form1Tests
         Dim resource = New Resources.ResourceManager("_7PinnedItemsTaskbarIconChanger.Resources", GetType(Form1).Assembly).GetObject("IconCache")
         For Each page In {0, 1}
             Find(Of TabControl)("XTabControl1").SelectedIndex = page
-            Find(Of Button)({"Button3", "Button9"}(page)).PerformClick()
+            ' Mono refuses to start the batch file, and the error is shown.
+            ClickAnswering({"Button3", "Button9"}(page), Sub(dialog) dialog.Close())
             Assert.Equal(resource, File.ReadAllBytes(Path.Combine(Root, "RebuildCache.bat")))
             File.Delete(Path.Combine(Root, "RebuildCache.bat"))
         Next
@@ -160,8 +161,8 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub CloseDeletesRebuildCacheFromTheProgramsFolder()
-        Dim batch = Path.Combine(Application.StartupPath, "RebuildCache.bat")
+    Public Sub CloseDeletesRebuildCacheFromTheCurrentFolder()
+        Dim batch = Path.Combine(Root, "RebuildCache.bat")
         File.WriteAllText(batch, "")
         Find(Of Button)("Button2").PerformClick()
         Assert.False(File.Exists(batch))
