@@ -68,7 +68,7 @@ Public Class Form1
     ''' Writes a batch file that force-kills every explorer.exe and starts it again, bringing the
     ''' taskbar back with the new icon.
     ''' </summary>
-    Private Sub writeScrpt()
+    Private Sub writeScript()
         Dim strScript As New System.Text.StringBuilder
         strScript.AppendLine("@echo off")
         strScript.AppendLine("taskkill /f /im explorer.exe")
@@ -222,7 +222,7 @@ L0:
             Process.Start(psi)
 
             'Restart the explorer
-            writeScrpt()
+            writeScript()
             Dim psi2 = New ProcessStartInfo("Restart.bat")
             With psi2
                 .WindowStyle = ProcessWindowStyle.Hidden
@@ -312,7 +312,7 @@ L0:
             Process.Start(psi)
 
             'Restart the explorer
-            writeScrpt()
+            writeScript()
             Dim psi2 = New ProcessStartInfo("Restart.bat")
             With psi2
                 .WindowStyle = ProcessWindowStyle.Hidden
