@@ -8,7 +8,7 @@ Public Class Form1
     ''' Fills phiconLarge and phiconSmall with icon handles; ReturnIcon asks for one icon at a time,
     ''' so nIcons is 1.
     ''' </summary>
-    Public Declare Function ExtractIcon Lib "shell32.dll" Alias "ExtractIconExA" _
+    Public Declare Function ExtractIconEx Lib "shell32.dll" Alias "ExtractIconExA" _
  (ByVal lpszFile As String, ByVal nIconIndex As Integer, _
  ByRef phiconLarge As Integer, ByRef phiconSmall As Integer, _
  ByVal nIcons As Integer) As Integer
@@ -19,9 +19,9 @@ Public Class Form1
     Private Function ReturnIcon(ByVal Path As String, ByVal Index As Integer, Optional ByVal small As Boolean = False) As Drawing.Icon
         Dim lIcon As Integer
         Dim sIcon As Integer
-        ExtractIcon(Path, Index, lIcon, sIcon, 1)
+        ExtractIconEx(Path, Index, lIcon, sIcon, 1)
         If lIcon = 0 Then
-            ExtractIcon(Path, 0, lIcon, sIcon, 1)
+            ExtractIconEx(Path, 0, lIcon, sIcon, 1)
         End If
         If lIcon <> 0 Then
             If Not small Then
